@@ -177,7 +177,7 @@ Public Class MainForm
             nabs(CType(ar, Integer)) = System.IO.Path.GetFileNameWithoutExtension(files(CType(ar, Integer)))
             MenuItem11.Items.Add(nabs(CType(ar, Integer)))
         Next
-        If i = -1 Then
+        If files.Length = 0 Then
             MsgBox("Пользовательские наборы отсутствуют." & vbLf & "Будет создан новый набор стихов", MsgBoxStyle.Exclamation, "Наборы текстов")
             Dim nNewName As Object = InputBox("Введите название набора, которое будет отображаться в игре", "Новый набор")
             If nNewName <> ("") Then
@@ -190,7 +190,6 @@ Public Class MainForm
                     FileClose(3)
                     ReDim nabs(0)
                     nabs(nabs.Length / 2 - 1) = CType(nNewName, String)
-                    nabs((nabs.Length / 2 - 1)) = CType(nNewName & ".nab", String)
                     MenuItem11.Items.Add(nNewName)
                 End If
             Else
@@ -280,7 +279,7 @@ Public Class MainForm
         Else
             Dim t As Short
             Randomize()
-            t = CShort(Int(Rnd() * UBound(BookSet)))
+            t = CShort(Int(Rnd() * BookSet.Length))
             ' Kept so that otv_ssyl can find and remove this verse in the "until all guessed"
             ' mode.
             num_gen_txt = t
@@ -307,7 +306,7 @@ Public Class MainForm
             povt = 4
         Else
             Randomize()
-            t = CShort(Int(Rnd() * UBound(BookSet)))
+            t = CShort(Int(Rnd() * BookSet.Length))
             bibGen = BookSet(t)
             If bibGen.ntxt_n = bibGen.ntxt_k Then
                 Label1.Text = bibGen.Book & " " & CStr(bibGen.nGl) & ":" & CStr(bibGen.ntxt_n)

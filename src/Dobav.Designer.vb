@@ -1,0 +1,3 @@
+Partial Class Dobav
+    Inherits System.Windows.Forms.Form
+End Class

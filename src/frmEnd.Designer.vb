@@ -1,0 +1,3 @@
+Partial Class frmEnd
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmEnd
+
+End Class

@@ -1,0 +1,3 @@
+Partial Class frmRec
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmRec
+
+End Class

@@ -1,0 +1,3 @@
+Partial Class frmRedtxt
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmRedtxt
+
+End Class

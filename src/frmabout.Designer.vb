@@ -1,0 +1,3 @@
+Partial Class frmabout
+    Inherits System.Windows.Forms.Form
+End Class
