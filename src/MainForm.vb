@@ -271,9 +271,11 @@ Public Class MainForm
     Public Sub gen_txt()
         ' When povt reaches 0, the remembered verse bibRem is shown again and the countdown
         ' restarts at 4. Each answer lowers povt by 1 before this call, so three random verses
-        ' come between repeats.
-        If IsFinished And povt = 0 Then
+        ' come between repeats. A remembered verse that was guessed has left BookSet and is not
+        ' repeated; otherwise its index is kept for otv_ssyl as for a random one.
+        If IsFinished And povt = 0 And Array.IndexOf(BookSet, bibRem) >= 0 Then
             bibGen = bibRem
+            num_gen_txt = CShort(Array.IndexOf(BookSet, bibRem))
             Label1.Text = bibGen.txt
             povt = 4
         Else
@@ -378,10 +380,10 @@ Public Class MainForm
             Label3.Text = "Счет:          " & ballok(CType(schet, String)) & " из"
         Else : Label3.Text = "Попытка №"
         End If
-        ' The normal scored mode ends after kol_txt texts. The "until all guessed" mode ends when
-        ' the points reach kol_txt, which is the verse count, since each hit is 1 point. The free
-        ' mode never ends here.
-        If (txt_num = kol_txt And game_obych And game) Or (schet = kol_txt And game_obych = False And game) Then
+        ' The normal scored mode ends after kol_txt texts. The "until all guessed" mode and the
+        ' training end when the points reach kol_txt, which is the verse count, since each hit is
+        ' 1 point and removes its verse.
+        If (txt_num = kol_txt And game_obych And game) Or (schet = kol_txt And game_obych = False) Then
             frmEnd.ShowDialog()
             ' This returns the window to the mode-selection state.
             MenuItem7.PerformClick()

@@ -1,3 +1,26 @@
+Option Compare Text
+Option Explicit On
 Public Class frmRec
+    ''' <summary>
+    ''' Lists the eight records of the current set, each after the name of its game.
+    ''' </summary>
+    Private Sub frmRec_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim records() As String = ReadRecords(CurrentBookSet)
+        Dim record() As String
+        Dim i As Short
+        Label1.Text = "Рекорды набора «" & CurrentBookSet & "»:" & vbLf
+        For i = 0 To 7
+            record = Split(records(i), ",")
+            ' The first two games count attempts, the other six count points.
+            If i < 2 Then
+                Label1.Text = Label1.Text & vbLf & RecordGames(i) & ": " & record(0) & " — " & record(1) & " " & popytok(record(1))
+            Else
+                Label1.Text = Label1.Text & vbLf & RecordGames(i) & ": " & record(0) & " — " & record(1) & " " & ballok(record(1))
+            End If
+        Next
+    End Sub
 
+    Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command1.Click
+        Me.Close()
+    End Sub
 End Class
