@@ -11,6 +11,8 @@ Friend Module Ui
     Public Answer As String = ""
     ''' <summary>Called with each dialog before it is answered.</summary>
     Public OnDialog As Action(Of Form)
+    ''' <summary>Dialogs of this type are left to the test.</summary>
+    Public Hold As Type
     ''' <summary>The type and texts of each dialog answered.</summary>
     Public ReadOnly Shown As New List(Of String)
     Public Const Header As String = ":---,1000;---,1000;---,0;---,0;---,0;---,0;---,0;---,0;"
@@ -33,6 +35,7 @@ Friend Module Ui
                      AddHandler closer.Tick, AddressOf AnswerDialogs
                      Shown.Clear()
                      OnDialog = Nothing
+                     Hold = Nothing
                      closer.Start()
                      Try
                          action()
@@ -50,8 +53,9 @@ Friend Module Ui
     End Sub
 
     Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-            If TypeOf f Is MainForm OrElse Not f.Visible Then Continue For
+        ' Only the newest dialog is answered: one opened from another must close first.
+        Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(d) d.Visible AndAlso Not TypeOf d Is MainForm)
+        If f IsNot Nothing AndAlso Not f.GetType() Is Hold Then
             If OnDialog IsNot Nothing Then OnDialog(f)
             Dim ok As Button = Nothing
             Dim texts As String = f.GetType().Name
@@ -62,7 +66,7 @@ Friend Module Ui
             Next
             Shown.Add(texts)
             If ok IsNot Nothing Then ok.PerformClick() Else f.Close()
-        Next
+        End If
     End Sub
 
     Public Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
