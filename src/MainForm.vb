@@ -772,9 +772,9 @@ Public Class MainForm
     End Sub
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         MyBase.WndProc(m)
-        ' This matches WM_SYSCOMMAND with SC_CLOSE and runs after the base handler has processed
-        ' it.
-        If m.Msg = &H112 And m.WParam.ToInt32 = &HF060 Then
+        ' This matches WM_SYSCOMMAND with SC_MINIMIZE and runs after the base handler has
+        ' processed it.
+        If m.Msg = &H112 And m.WParam.ToInt32 = &HF020 Then
             ShowInTaskbar = Not MenuItem18.Checked
             NotifyIcon1.Visible = MenuItem18.Checked
         End If
