@@ -216,12 +216,6 @@ Module Module1
         ReadRecords = Split(Mid(header, InStr(1, header, ":") + 1), ";")
     End Function
     ''' <summary>
-    ''' The game of each record of the header, in the header's order.
-    ''' </summary>
-    Public ReadOnly RecordGames() As String = {"До угадывания всех, «Где написано?»", "До угадывания всех, «Что написано?»", _
-        "10 текстов, «Где написано?»", "10 текстов, «Что написано?»", "20 текстов, «Где написано?»", _
-        "20 текстов, «Что написано?»", "50 текстов, «Где написано?»", "50 текстов, «Что написано?»"}
-    ''' <summary>
     ''' Sorts in place, ascending by book, chapter and first verse. The key packs these as
     ''' book*1000000 + chapter*1000 + verse, so 43:3:16 gives 43003016. Chapters and verses must
     ''' stay below 1000 to keep the order. An empty array is left as it is.

@@ -2,6 +2,12 @@ Option Compare Text
 Option Explicit On
 Public Class frmRec
     ''' <summary>
+    ''' The game of each record of the header, in the header's order.
+    ''' </summary>
+    Private ReadOnly RecordGames() As String = {"До угадывания всех, «Где написано?»", "До угадывания всех, «Что написано?»", _
+        "10 текстов, «Где написано?»", "10 текстов, «Что написано?»", "20 текстов, «Где написано?»", _
+        "20 текстов, «Что написано?»", "50 текстов, «Где написано?»", "50 текстов, «Что написано?»"}
+    ''' <summary>
     ''' Lists the eight records of the current set, each after the name of its game.
     ''' </summary>
     Private Sub frmRec_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
