@@ -241,7 +241,7 @@ Module Module1
     Public Function ballok(ByVal kolvo As String) As String
         If Len(kolvo) >= 2 Then kolvo = Mid(kolvo, Len(kolvo) - 1)
         Select Case kolvo
-            Case 11, 12, 13
+            Case 11, 12, 13, 14
                 ballok = "баллов"
                 Exit Function
         End Select
@@ -261,7 +261,7 @@ Module Module1
     Public Function textov(ByVal kolvo As String) As String
         If Len(kolvo) >= 2 Then kolvo = Mid(kolvo, Len(kolvo) - 1)
         Select Case kolvo
-            Case 11, 12, 13
+            Case 11, 12, 13, 14
                 textov = "текстов"
                 Exit Function
         End Select
@@ -281,7 +281,7 @@ Module Module1
     Public Function popytok(ByVal kolvo As String) As String
         If Len(kolvo) >= 2 Then kolvo = Mid(kolvo, Len(kolvo) - 1)
         Select Case kolvo
-            Case 11, 12, 13
+            Case 11, 12, 13, 14
                 popytok = "попыток"
                 Exit Function
         End Select
@@ -301,7 +301,7 @@ Module Module1
     Public Function AttemptsAccusativeWord(ByVal kolvo As String) As String
         If Len(kolvo) >= 2 Then kolvo = Mid(kolvo, Len(kolvo) - 1)
         Select Case kolvo
-            Case 11, 12, 13
+            Case 11, 12, 13, 14
                 AttemptsAccusativeWord = "попыток"
                 Exit Function
         End Select
