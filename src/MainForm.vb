@@ -125,7 +125,7 @@ Public Class MainForm
         Label8.Text = "0"
         schet = 0
         txt_num = 0
-        IsFinished = False
+        zakrepl = False
         tick = 0
         resize1()
         ' Setting the index fires the ListBox1 handler, which fills the chapters and, through
@@ -264,7 +264,7 @@ Public Class MainForm
         If chbZakrepl.Checked = True Then
             chbZakrepl.Checked = False
             chbZakrepl.Enabled = False
-            IsFinished = False
+            zakrepl = False
         End If
     End Sub
 
@@ -273,7 +273,7 @@ Public Class MainForm
         ' restarts at 4. Each answer lowers povt by 1 before this call, so three random verses
         ' come between repeats. A remembered verse that was guessed has left BookSet and is not
         ' repeated; otherwise its index is kept for otv_ssyl as for a random one.
-        If IsFinished And povt = 0 And Array.IndexOf(BookSet, bibRem) >= 0 Then
+        If zakrepl And povt = 0 And Array.IndexOf(BookSet, bibRem) >= 0 Then
             bibGen = bibRem
             num_gen_txt = CShort(Array.IndexOf(BookSet, bibRem))
             Label1.Text = bibGen.txt
@@ -297,7 +297,7 @@ Public Class MainForm
         Dim t As Short
         TextBox1.Text = ""
 
-        If IsFinished And povt = 0 Then
+        If zakrepl And povt = 0 Then
             bibGen = bibRem
             ' A one-verse reference looks like "Book 3:16" and a range like "Book 3:16-17".
             If bibGen.ntxt_n = bibGen.ntxt_k Then
@@ -367,8 +367,8 @@ Public Class MainForm
         ShowMistakeHighlights(ocenka)
         schet += CType(ocenka, Short)
         ResultWindow.ShowDialog()
-        ' IsFinished is read only after the dialog closes.
-        chbZakrepl.Checked = IsFinished
+        ' zakrepl is read only after the dialog closes.
+        chbZakrepl.Checked = zakrepl
         ListBox1.BackColor = ColorTranslator.FromOle(CInt(RGB(255, 224, 192)))
         ListBox2.BackColor = ColorTranslator.FromOle(CInt(RGB(255, 224, 192)))
         ListBox3.BackColor = ColorTranslator.FromOle(CInt(RGB(255, 224, 192)))
@@ -388,7 +388,7 @@ Public Class MainForm
             ' This returns the window to the mode-selection state.
             MenuItem7.PerformClick()
         Else
-            If IsFinished Then
+            If zakrepl Then
                 povt -= CType(1, Short)
                 chbZakrepl.Enabled = True
                 chbZakrepl.Checked = True
@@ -523,7 +523,7 @@ Public Class MainForm
         schet += CType(ocenka, Short)
 
         ResultWindow.ShowDialog()
-        chbZakrepl.Checked = IsFinished
+        chbZakrepl.Checked = zakrepl
         Label8.Text = CStr(schet)
         Label7.Text = CType((txt_num * 3), String)
 
@@ -531,7 +531,7 @@ Public Class MainForm
             frmEnd.ShowDialog()
             MenuItem7.PerformClick()
         Else
-            If IsFinished Then
+            If zakrepl Then
                 povt -= CType(1, Short)
                 chbZakrepl.Enabled = True
                 chbZakrepl.Checked = True
@@ -541,26 +541,26 @@ Public Class MainForm
         End If
     End Sub
 
-    Public Sub ShowMistakeHighlights(ByRef e As Short)
+    Public Sub ShowMistakeHighlights(ByRef score As Short)
 
         If game_obych Then
-            If e < 3 Then
+            If score < 3 Then
                 ' In the normal mode more lists turn red the lower the score: the verse list at 2,
                 ' the chapter list too at 1 and all three at 0.
                 ListBox3.BackColor = ColorTranslator.FromOle(CInt(RGB(255, 0, 0)))
                 ListBox3.Refresh()
             End If
-            If e < 2 Then
+            If score < 2 Then
                 ListBox2.BackColor = ColorTranslator.FromOle(CInt(RGB(255, 0, 0)))
                 ListBox2.Refresh()
             End If
-            If e < 1 Then
+            If score < 1 Then
                 ListBox1.BackColor = ColorTranslator.FromOle(CInt(RGB(255, 0, 0)))
                 ListBox1.Refresh()
             End If
         Else
             ' Other modes score 0 or 1, so either all three lists turn red or none do.
-            If e = 0 Then
+            If score = 0 Then
                 ListBox3.BackColor = ColorTranslator.FromOle(CInt(RGB(255, 0, 0)))
                 ListBox3.Refresh()
                 ListBox2.BackColor = ColorTranslator.FromOle(CInt(RGB(255, 0, 0)))

@@ -26,7 +26,7 @@ Module Module1
     ''' </summary>
     Public ocenka As Short
     Public kol_txt As Short
-    Public IsFinished As Boolean
+    Public zakrepl As Boolean 'запомненный текст bibRem повторяется
     Public nnab As Short
     Public nabs() As String
     Public num_gen_txt As Short 'переменная, содержащая номер сгенерированного текста

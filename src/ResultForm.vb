@@ -7,7 +7,7 @@ Friend Class ResultForm
     ''' shown. The compact layout with height 164 is applied first. Only the branches that show
     ''' verse text enlarge the form to 400.
     ''' </summary>
-    Private Sub Form3_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub ResultForm_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim mLoc As System.Drawing.Point
         Me.Height = 164
         mLoc.Y = 93
@@ -110,7 +110,7 @@ Friend Class ResultForm
         ' Unchecking does not undo the marking.
         If Check1.CheckState Then
             bibRem = bibGen
-            IsFinished = True
+            zakrepl = True
             povt = 4
         End If
     End Sub

@@ -135,7 +135,7 @@ Public Class GameTests
                 Assert.True(f.chbZakrepl.Checked)
                 GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.chbZakrepl, {EventArgs.Empty})
                 Assert.False(f.chbZakrepl.Checked)
-                Assert.False(IsFinished)
+                Assert.False(zakrepl)
                 Assert.DoesNotContain(Shown, Function(s) Not s.StartsWith("ResultForm"))
             End Sub)
     End Sub
