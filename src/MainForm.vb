@@ -17,7 +17,7 @@ Public Class MainForm
         While Not EOF(1) 'цикл до конца файла
             textline = LineInput(1)
             BookSet(i) = fnTobib(textline)
-            i += CType(1, Short)
+            i += 1
         End While
         FileClose(1)
 
@@ -70,13 +70,12 @@ Public Class MainForm
         ListBox2.Visible = vsp_ssyl 'Listbox2
         ListBox3.Visible = vsp_ssyl 'Listbox3
         TextBox1.Visible = Not vsp_ssyl
-        ' The checkbox shows only when game is False.
-        chbZakrepl.Visible = (Not game) Or (Not game And game_obych)
+        chbZakrepl.Visible = Not game
         chbZakrepl.Enabled = False
 
         If vsp_ssyl Then
             Label1.Width = 424
-            Label1.BackColor = ColorTranslator.FromOle(CInt(RGB(255, 224, 192)))
+            Label1.BackColor = ColorTranslator.FromOle(RGB(255, 224, 192))
             Label1.BorderStyle = BorderStyle.Fixed3D
             Label1.Font = New Font("Arial", 12, FontStyle.Regular)
             Label1.TextAlign = ContentAlignment.TopLeft
@@ -85,7 +84,7 @@ Public Class MainForm
             Label5.Text = "Укажите, где записаны эти слова:"
         Else
             Label1.Width = 345
-            Label1.BackColor = ColorTranslator.FromOle(CInt(RGB(255, 192, 128)))
+            Label1.BackColor = ColorTranslator.FromOle(RGB(255, 192, 128))
             Label1.BorderStyle = BorderStyle.None
             Label1.Font = New Font("Comic Sans Ms", 14, FontStyle.Regular)
             Label1.TextAlign = ContentAlignment.MiddleCenter
@@ -142,8 +141,8 @@ Public Class MainForm
 
     Private Sub glavn1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim files() As String
-        Dim i, j As Object
-        Dim ar As Object
+        Dim i, j As Integer
+        Dim ar As Integer
 
         ' Each line is one book, in the same order as ListBox1. The first number is its chapter
         ' count, and each next number is the verse count of that chapter. For example, "3,10,12,8"
@@ -156,11 +155,11 @@ Public Class MainForm
             ' Val returns 0 for a non-numeric field. The field after the last comma is stored
             ' separately below.
             While InStr(1, textline, ",", CompareMethod.Text) <> 0
-                nomera(CType(i, Integer), CType(j, Integer)) = CType(Val(Mid(textline, 1, InStr(1, textline, ",", CompareMethod.Text) - 1)), Short)
+                nomera(i, j) = CType(Val(Mid(textline, 1, InStr(1, textline, ",", CompareMethod.Text) - 1)), Short)
                 textline = Mid(textline, InStr(1, textline, ",", CompareMethod.Text) + 1)
                 j += 1
             End While
-            nomera(CType(i, Integer), CType(j, Integer)) = CType(Val(textline), Short)
+            nomera(i, j) = CType(Val(textline), Short)
 
             i += 1
         Loop Until EOF(1)
@@ -173,23 +172,22 @@ Public Class MainForm
         files = System.IO.Directory.GetFiles(System.IO.Directory.GetCurrentDirectory, "*.nab")
         ReDim Preserve nabs(files.Length - 1)
         For ar = 0 To files.Length - 1
-            nabs(CType(ar, Integer)) = files(CType(ar, Integer))
-            nabs(CType(ar, Integer)) = System.IO.Path.GetFileNameWithoutExtension(files(CType(ar, Integer)))
-            MenuItem11.Items.Add(nabs(CType(ar, Integer)))
+            nabs(ar) = System.IO.Path.GetFileNameWithoutExtension(files(ar))
+            MenuItem11.Items.Add(nabs(ar))
         Next
         If files.Length = 0 Then
             MsgBox("Пользовательские наборы отсутствуют." & vbLf & "Будет создан новый набор стихов", MsgBoxStyle.Exclamation, "Наборы текстов")
-            Dim nNewName As Object = InputBox("Введите название набора, которое будет отображаться в игре", "Новый набор")
-            If nNewName <> ("") Then
+            Dim nNewName As String = InputBox("Введите название набора, которое будет отображаться в игре", "Новый набор")
+            If nNewName <> "" Then
                 If System.IO.File.Exists(nNewName & ".nab") = True Then
                     MsgBox("Файл с таким именем уже имеется " & vbLf & "выберите другое имя.", MsgBoxStyle.Exclamation, "Ошибка!")
                 Else
-                    FileOpen(3, CType(nNewName & ".nab", String), OpenMode.Output, OpenAccess.Write)
+                    FileOpen(3, nNewName & ".nab", OpenMode.Output, OpenAccess.Write)
                     PrintLine(3, "0%0^0-0_" & nNewName & ":---,1000;---,1000;---,0;---,0;---,0;---,0;---,0;---,0;") 'пишем в 1-ю строку файла, где содержится имя набора
                     PrintLine(3, "1%1^1-1_В начале сотворил Бог небо и землю.") 'пишем в первую строку набора
                     FileClose(3)
                     ReDim nabs(0)
-                    nabs(nabs.Length / 2 - 1) = CType(nNewName, String)
+                    nabs(0) = nNewName
                     MenuItem11.Items.Add(nNewName)
                 End If
             Else
@@ -237,7 +235,7 @@ Public Class MainForm
         ListBox2.Items.Clear()
         ' The chapter count comes from column 0 of nomera for this book; books are numbered from
         ' 1.
-        For i = 1 To nomera(CType(ListBox1.SelectedIndex + 1, Integer), 0)
+        For i = 1 To nomera(ListBox1.SelectedIndex + 1, 0)
             ListBox2.Items.Add(i)
         Next
         ListBox2.SelectedIndex = 0
@@ -248,9 +246,9 @@ Public Class MainForm
     End Sub
 
     Public Sub listbox2_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ListBox2.SelectedIndexChanged
-        Dim i, j As Object
+        Dim j As Integer
         ListBox3.Items.Clear()
-        For j = 1 To nomera(CType(ListBox1.SelectedIndex + 1, Integer), CType(ListBox2.SelectedIndex + 1, Integer))
+        For j = 1 To nomera(ListBox1.SelectedIndex + 1, ListBox2.SelectedIndex + 1)
             ListBox3.Items.Add(j)
         Next
         ListBox3.SelectedIndex = 0
@@ -288,7 +286,7 @@ Public Class MainForm
             bibGen = BookSet(t)
             Label1.Text = bibGen.txt
         End If
-        txt_num += CType(1, Short)
+        txt_num += 1
         Label4.Text = CType(txt_num, String)
         Label6.Text = CType(kol_txt, String)
     End Sub
@@ -316,7 +314,7 @@ Public Class MainForm
                 Label1.Text = bibGen.Book & " " & CStr(bibGen.nGl) & ":" & CStr(bibGen.ntxt_n) & "-" & CStr(bibGen.ntxt_k)
             End If
         End If
-        txt_num += CType(1, Short)
+        txt_num += 1
         Label4.Text = CType(txt_num, String)
         Label6.Text = CType(kol_txt, String)
     End Sub
@@ -356,7 +354,7 @@ Public Class MainForm
         If Not game_obych Then
             If ocenka = 3 Then
                 ocenka = 1
-                BookSet(CType(num_gen_txt, Integer)).nBook = 77
+                BookSet(num_gen_txt).nBook = 77
                 sortmass(BookSet) 'Сортировка простым перебором
                 ReDim Preserve BookSet(BookSet.Length - 2)
             Else : ocenka = 0
@@ -365,13 +363,13 @@ Public Class MainForm
         ' The highlights go up before the modal result window so the wrong lists stay red while it
         ' is open. They are reset after it closes.
         ShowMistakeHighlights(ocenka)
-        schet += CType(ocenka, Short)
+        schet += ocenka
         ResultWindow.ShowDialog()
         ' zakrepl is read only after the dialog closes.
         chbZakrepl.Checked = zakrepl
-        ListBox1.BackColor = ColorTranslator.FromOle(CInt(RGB(255, 224, 192)))
-        ListBox2.BackColor = ColorTranslator.FromOle(CInt(RGB(255, 224, 192)))
-        ListBox3.BackColor = ColorTranslator.FromOle(CInt(RGB(255, 224, 192)))
+        ListBox1.BackColor = ColorTranslator.FromOle(RGB(255, 224, 192))
+        ListBox2.BackColor = ColorTranslator.FromOle(RGB(255, 224, 192))
+        ListBox3.BackColor = ColorTranslator.FromOle(RGB(255, 224, 192))
 
         Label8.Text = CStr(schet)
         ' The maximum is 3 points per text, so 5 texts give 15.
@@ -389,7 +387,7 @@ Public Class MainForm
             MenuItem7.PerformClick()
         Else
             If zakrepl Then
-                povt -= CType(1, Short)
+                povt -= 1
                 chbZakrepl.Enabled = True
                 chbZakrepl.Checked = True
             End If
@@ -400,7 +398,7 @@ Public Class MainForm
 
     Public Sub otv_text()
         '###############Ответ на вопрос "Что написано"###############################################
-        Dim i, j As Object
+        Dim i, j As Integer
         Dim text1 As String = bibGen.txt
         Dim text2 As String = ""
         Dim y, y1 As Short
@@ -411,11 +409,11 @@ Public Class MainForm
             ' space. Codes 192 to 223 (uppercase) get 32 added to make them lowercase, and digits,
             ' punctuation and Latin letters are dropped. For example, "Бог, небо!" becomes "бог
             ' небо".
-            If Asc(Mid(text1, CType(i, Integer), 1)) > 191 Or Asc(Mid(text1, CType(i, Integer), 1)) = 32 Or Asc(Mid(text1, CType(i, Integer), 1)) = 184 Then
-                If Asc(Mid(text1, CType(i, Integer), 1)) > 191 And Asc(Mid(text1, CType(i, Integer), 1)) < 224 Then
-                    text2 = text2 & Chr(Asc(Mid(text1, CType(i, Integer), 1)) + 32)
+            If Asc(Mid(text1, i, 1)) > 191 Or Asc(Mid(text1, i, 1)) = 32 Or Asc(Mid(text1, i, 1)) = 184 Then
+                If Asc(Mid(text1, i, 1)) > 191 And Asc(Mid(text1, i, 1)) < 224 Then
+                    text2 = text2 & Chr(Asc(Mid(text1, i, 1)) + 32)
                 Else
-                    text2 = text2 & Mid(text1, CType(i, Integer), 1)
+                    text2 = text2 & Mid(text1, i, 1)
                 End If
             End If
         Next
@@ -425,24 +423,24 @@ Public Class MainForm
         ' Trim after each cut swallows runs of spaces, so double spaces do not produce empty
         ' words.
         While InStr(text1, " ", CompareMethod.Text) <> 0
-            ReDim Preserve ar(CType(j, Integer))
-            ar(CType(j, Integer)) = Mid(text1, 1, InStr(text1, " ", CompareMethod.Text) - 1)
+            ReDim Preserve ar(j)
+            ar(j) = Mid(text1, 1, InStr(text1, " ", CompareMethod.Text) - 1)
             text1 = Trim(Mid(text1, InStr(text1, " ", CompareMethod.Text) + 1))
             j += 1
         End While
 
-        ReDim Preserve ar(CType(j, Integer))
-        ar(CType(j, Integer)) = text1
+        ReDim Preserve ar(j)
+        ar(j) = text1
 
         text1 = TextBox1.Text
 
         text2 = ""
         For i = 1 To TextBox1.Text.Length
-            If Asc(Mid(text1, CType(i, Integer), 1)) > 191 Or Asc(Mid(text1, CType(i, Integer), 1)) = 32 Or Asc(Mid(text1, CType(i, Integer), 1)) = 184 Then
-                If Asc(Mid(text1, CType(i, Integer), 1)) > 191 And Asc(Mid(text1, CType(i, Integer), 1)) < 224 Then
-                    text2 = text2 & Chr(Asc(Mid(text1, CType(i, Integer), 1)) + 32)
+            If Asc(Mid(text1, i, 1)) > 191 Or Asc(Mid(text1, i, 1)) = 32 Or Asc(Mid(text1, i, 1)) = 184 Then
+                If Asc(Mid(text1, i, 1)) > 191 And Asc(Mid(text1, i, 1)) < 224 Then
+                    text2 = text2 & Chr(Asc(Mid(text1, i, 1)) + 32)
                 Else
-                    text2 = text2 & Mid(text1, CType(i, Integer), 1)
+                    text2 = text2 & Mid(text1, i, 1)
                 End If
             End If
         Next
@@ -450,14 +448,14 @@ Public Class MainForm
 
         j = 0
         While InStr(text1, " ", CompareMethod.Text) <> 0
-            ReDim Preserve arr1(CType(j, Integer))
-            arr1(CType(j, Integer)) = Mid(text1, 1, InStr(text1, " ", CompareMethod.Text) - 1)
+            ReDim Preserve arr1(j)
+            arr1(j) = Mid(text1, 1, InStr(text1, " ", CompareMethod.Text) - 1)
             text1 = Trim(Mid(text1, InStr(text1, " ", CompareMethod.Text) + 1))
             j += 1
         End While
 
-        ReDim Preserve arr1(CType(j, Integer))
-        arr1(CType(j, Integer)) = text1
+        ReDim Preserve arr1(j)
+        arr1(j) = text1
 
         ocenka = 0
         Dim k As Short
@@ -465,12 +463,12 @@ Public Class MainForm
         ' Word order is ignored, and a repeated word counts only as often as it occurs in the
         ' verse. Empty input leaves k at 0.
         For y = 0 To CType(arr1.Length - 1, Short)
-            If arr1(CType(y, Integer)) <> "" Then
+            If arr1(y) <> "" Then
                 For y1 = 0 To CType(ar.Length - 1, Short)
-                    If arr1(CType(y, Integer)) = ar(CType(y1, Integer)) And ar(CType(y1, Integer)) <> "" Then
-                        k += CType(1, Short)
-                        arr1(CType(y, Integer)) = ""
-                        ar(CType(y1, Integer)) = ""
+                    If arr1(y) = ar(y1) And ar(y1) <> "" Then
+                        k += 1
+                        arr1(y) = ""
+                        ar(y1) = ""
                     End If
                 Next
             End If
@@ -520,7 +518,7 @@ Public Class MainForm
                 End If
             End If
         End If
-        schet += CType(ocenka, Short)
+        schet += ocenka
 
         ResultWindow.ShowDialog()
         chbZakrepl.Checked = zakrepl
@@ -532,7 +530,7 @@ Public Class MainForm
             MenuItem7.PerformClick()
         Else
             If zakrepl Then
-                povt -= CType(1, Short)
+                povt -= 1
                 chbZakrepl.Enabled = True
                 chbZakrepl.Checked = True
             End If
@@ -547,25 +545,25 @@ Public Class MainForm
             If score < 3 Then
                 ' In the normal mode more lists turn red the lower the score: the verse list at 2,
                 ' the chapter list too at 1 and all three at 0.
-                ListBox3.BackColor = ColorTranslator.FromOle(CInt(RGB(255, 0, 0)))
+                ListBox3.BackColor = ColorTranslator.FromOle(RGB(255, 0, 0))
                 ListBox3.Refresh()
             End If
             If score < 2 Then
-                ListBox2.BackColor = ColorTranslator.FromOle(CInt(RGB(255, 0, 0)))
+                ListBox2.BackColor = ColorTranslator.FromOle(RGB(255, 0, 0))
                 ListBox2.Refresh()
             End If
             If score < 1 Then
-                ListBox1.BackColor = ColorTranslator.FromOle(CInt(RGB(255, 0, 0)))
+                ListBox1.BackColor = ColorTranslator.FromOle(RGB(255, 0, 0))
                 ListBox1.Refresh()
             End If
         Else
             ' Other modes score 0 or 1, so either all three lists turn red or none do.
             If score = 0 Then
-                ListBox3.BackColor = ColorTranslator.FromOle(CInt(RGB(255, 0, 0)))
+                ListBox3.BackColor = ColorTranslator.FromOle(RGB(255, 0, 0))
                 ListBox3.Refresh()
-                ListBox2.BackColor = ColorTranslator.FromOle(CInt(RGB(255, 0, 0)))
+                ListBox2.BackColor = ColorTranslator.FromOle(RGB(255, 0, 0))
                 ListBox2.Refresh()
-                ListBox1.BackColor = ColorTranslator.FromOle(CInt(RGB(255, 0, 0)))
+                ListBox1.BackColor = ColorTranslator.FromOle(RGB(255, 0, 0))
                 ListBox1.Refresh()
             End If
         End If
@@ -575,10 +573,10 @@ Public Class MainForm
         MenuItem2.Enabled = True
         ' Index 0 of each combo picks the scored game, the normal mode and the "where is it
         ' written" mode.
-        game = CBool(MenuItem3.SelectedIndex = 0)
+        game = MenuItem3.SelectedIndex = 0
 
-        game_obych = CBool(MenuItem4.SelectedIndex = 0)
-        vsp_ssyl = CBool(MenuItem5.SelectedIndex = 0)
+        game_obych = MenuItem4.SelectedIndex = 0
+        vsp_ssyl = MenuItem5.SelectedIndex = 0
         If game Then
 
             If MenuItem6.SelectedIndex = 0 Then kol_txt = 10
@@ -592,8 +590,6 @@ Public Class MainForm
         Else
             If game_obych Then
                 kol_txt = 1000
-            Else
-
             End If
             InitGame()
         End If
@@ -669,14 +665,12 @@ Public Class MainForm
         ListBox2.Visible = False 'Listbox2
         ListBox3.Visible = False 'Listbox3
         chbZakrepl.Visible = False
-        ListBox1.Visible = False
         TextBox1.Visible = False
         resize1()
     End Sub
 
     Private Sub MenuItem11_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem11.SelectedIndexChanged
         ' nabs and the MenuItem11 items must stay in the same order.
-        CurrentBookSet = nabs(MenuItem11.SelectedIndex)
         CurrentBookSet = nabs(MenuItem11.SelectedIndex)
     End Sub
 
@@ -686,7 +680,7 @@ Public Class MainForm
         MenuItem11.Items.Clear()
         Dim i As Short
         For i = 0 To CType(nabs.Length - 1, Short)
-            MenuItem11.Items.Add(nabs(CType(i, Integer)))
+            MenuItem11.Items.Add(nabs(i))
         Next
         MenuItem11.SelectedIndex = 0
     End Sub
@@ -732,25 +726,25 @@ Public Class MainForm
             PictureBox1.Location = t
 
             t.X = CInt(Me.Size.Width / 2 - Label14.Size.Width / 2)
-            t.Y += CType(PictureBox1.Size.Height + 10, Integer)
+            t.Y += PictureBox1.Size.Height + 10
             Label14.Location = t
         Else
             t.X = 12
             t.Y = 320
             PictureBox1.Location = t
 
-            t.X = CType(chbZakrepl.Location.X, Integer)
-            t.Y = CType(Me.Size.Height - 67, Integer)
+            t.X = chbZakrepl.Location.X
+            t.Y = Me.Size.Height - 67
             chbZakrepl.Location = t
 
             t.X = btnOtvet.Location.X
-            t.Y = CType(Size.Height - 100, Integer)
+            t.Y = Size.Height - 100
             btnOtvet.Location = t
             ' During a game the lists stretch with the window, keeping 160 pixels for the rest of
             ' the layout.
-            ListBox1.Height = CType(Me.Height - 160, Integer)
-            ListBox2.Height = CType(Me.Height - 160, Integer)
-            ListBox3.Height = CType(Me.Height - 160, Integer)
+            ListBox1.Height = Me.Height - 160
+            ListBox2.Height = Me.Height - 160
+            ListBox3.Height = Me.Height - 160
         End If
     End Sub
 

@@ -194,12 +194,10 @@ Module Module1
     ''' and more than 32767 lines overflows Short.
     ''' </summary>
     Public Function kol_str(ByVal fname As String) As Short
-        Dim fd As Object
-
         kol_str = 0
         FileOpen(11, fname, OpenMode.Input)
         Do Until EOF(11)
-            fd = LineInput(11)
+            LineInput(11)
             kol_str = kol_str + 1
         Loop
         FileClose(11)

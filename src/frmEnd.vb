@@ -26,7 +26,7 @@ Public Class frmEnd
             result = txt_num
             Label1.Text = gamer & ", вы угадали все " & CStr(kol_txt) & " " & textov(CStr(kol_txt)) & " за " & CStr(txt_num) & " " & AttemptsAccusativeWord(CStr(txt_num)) & "."
         End If
-        If Not vsp_ssyl Then nRec += CType(1, Short)
+        If Not vsp_ssyl Then nRec += 1
 
         records = ReadRecords(CurrentBookSet)
         Dim record() As String = Split(records(nRec), ",")

@@ -21,7 +21,7 @@ Public Class frmRedtxt
         Dim i As Short = 0
         While Not EOF(1)
             bibRed(i) = fnTobib(LineInput(1))
-            i += CType(1, Short)
+            i += 1
         End While
         FileClose(1)
         sortmass(bibRed)
